@@ -46,7 +46,7 @@ Public Class Form2
 
 
         If Button3.BackColor = Color.LimeGreen Then
-            Dim SDat As StreamWriter = New StreamWriter(My.Computer.FileSystem.SpecialDirectories.MyDocuments + "\ATV-Config\Config.ini")
+            Dim SDat As StreamWriter = New StreamWriter(My.Computer.FileSystem.SpecialDirectories.MyDocuments + "\ATV-config\Config.ini")
 
             SDat.Write(TextBox1.Text)
             SDat.Close()
@@ -56,7 +56,7 @@ Public Class Form2
             Timer1.Enabled = True
         End If
         If Button4.BackColor = Color.LimeGreen Then
-            Dim SDat As StreamWriter = New StreamWriter(My.Computer.FileSystem.SpecialDirectories.MyDocuments + "\ATV-Config\HAMNET.ini")
+            Dim SDat As StreamWriter = New StreamWriter(My.Computer.FileSystem.SpecialDirectories.MyDocuments + "\ATV-config\HAMNET.ini")
 
             SDat.Write(TextBox1.Text)
             SDat.Close()
@@ -64,7 +64,7 @@ Public Class Form2
             Timer1.Enabled = True
         End If
         If Button5.BackColor = Color.LimeGreen Then
-            Dim SDat As StreamWriter = New StreamWriter(My.Computer.FileSystem.SpecialDirectories.MyDocuments + "\ATV-Config\NETPING.ini")
+            Dim SDat As StreamWriter = New StreamWriter(My.Computer.FileSystem.SpecialDirectories.MyDocuments + "\ATV-config\NETPING.ini")
 
             SDat.Write(TextBox1.Text)
             SDat.Close()
@@ -72,7 +72,7 @@ Public Class Form2
             Timer1.Enabled = True
         End If
         If Button6.BackColor = Color.LimeGreen Then
-            Dim SDat As StreamWriter = New StreamWriter(My.Computer.FileSystem.SpecialDirectories.MyDocuments + "\ATV-Config\SKYPE.ini")
+            Dim SDat As StreamWriter = New StreamWriter(My.Computer.FileSystem.SpecialDirectories.MyDocuments + "\ATV-config\SKYPE.ini")
 
             SDat.Write(TextBox1.Text)
             SDat.Close()

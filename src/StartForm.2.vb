@@ -401,7 +401,68 @@ Partial Public Class StartForm
 
     End Sub
 
+    ''' <summary>
+    ''' Captions of Button1-Button12 from Config.ini for the bank that Button13 names. In the HAM
+    ''' banks the callers set the captions from lines9.
+    ''' </summary>
+    Friend Sub Bank()
+        If Microsoft.VisualBasic.Left(Button13.Text, 5) <> "Bank " Then Exit Sub
+        Dim First As Integer = (CInt(Mid(Button13.Text, 6)) - 1) * 24
+        For Nr As Integer = 1 To 12
+            GroupBox2.Controls("Button" & Nr).Text = lines(First + (Nr - 1) * 2)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Removes the selection marker from Button1-Button13 and the LimeGreen from Button1-Button12.
+    ''' </summary>
+    Private Sub Button_Clear()
+        For Nr As Integer = 1 To 12
+            Dim Kanal As Button = GroupBox2.Controls("Button" & Nr)
+            Kanal.Image = Nothing
+            Kanal.BackColor = SystemColors.Control
+            Kanal.UseVisualStyleBackColor = True
+        Next
+        Button13.Image = Nothing
+    End Sub
+
     '=================================================================================================================Channel Buttons
+
+    ''' <summary>
+    ''' Marks the clicked channel and plays its stream address: Config.ini in Banks 1 and 3-7, lines9
+    ''' in the HAM banks (BankRam 8 and 9). In Bank 2 the click only selects the relay station.
+    ''' </summary>
+    Private Sub Channel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click, Button2.Click, Button3.Click, Button4.Click, Button5.Click, Button6.Click, Button7.Click, Button8.Click, Button9.Click, Button10.Click, Button11.Click, Button12.Click
+        Dim Adresse As String
+        Button_Clear()
+        sender.BackColor = Color.LimeGreen
+        sender.Image = PictureBox3.Image
+        ButtonRam = sender.Text
+        If Button13.Text = "Bank 2" Then Exit Sub
+        ChannelRam = CInt(Mid(sender.Name, 7))
+        If Button13.Text = "HAM-1" Or Button13.Text = "HAM-2" Then
+            BankRam = If(Button13.Text = "HAM-1", 8, 9)
+            Adresse = lines9((BankRam - 8) * 36 + (ChannelRam - 1) * 3 + 1)
+        Else
+            BankRam = CInt(Mid(Button13.Text, 6))
+            Adresse = lines((BankRam - 1) * 24 + (ChannelRam - 1) * 2 + 1)
+        End If
+        AxVLCPlugin21.playlist.items.clear()
+        AxVLCPlugin21.playlist.add(Adresse)
+        AxVLCPlugin21.playlist.play()
+    End Sub
+
+    ''' <summary>
+    ''' Steps the stream volume while Button15 (up) or Button16 (down) is held.
+    ''' </summary>
+    Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
+        If Button15_Mouse = "dw" Then ProgressValue = Math.Min(ProgressValue + 2, ProgressBar1.Maximum)
+        If Button16_Mouse = "dw" Then ProgressValue = Math.Max(ProgressValue - 2, ProgressBar1.Minimum)
+        If Button15_Mouse = "dw" Or Button16_Mouse = "dw" Then
+            AxVLCPlugin21.audio.Volume = ProgressValue
+            ProgressBar1.Value = ProgressValue
+        End If
+    End Sub
     Private Sub Button15_MouseUp(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button15.MouseUp
         ' "dw" holds from MouseDown until MouseUp sets "up", so the button's held state can be
         ' read at any time.
@@ -633,6 +694,29 @@ Partial Public Class StartForm
             Disconnect = 0
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' The picture at that address, or Nothing where it can't be fetched.
+    ''' </summary>
+    Private Function DB0QF(ByVal url As String) As Image
+        Try
+            Using Client As New Net.WebClient
+                Return Image.FromStream(New IO.MemoryStream(Client.DownloadData(url)))
+            End Using
+        Catch ex As Exception
+            Return Nothing
+        End Try
+    End Function
+
+    Private Sub ConnectStream_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ConnectStream.Tick
+        Connect = Connect + 1
+        ConnectStream.Enabled = False
+        AxVLCPlugin21.playlist.play()
+    End Sub
+
+    Private Sub Label12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label12.Click
+        GroupBox1.Visible = True
     End Sub
 
     Private Sub Label7_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label7.Click

@@ -216,6 +216,35 @@ Partial Public Class StartForm
         AxVLCPlugin21.Height = 396
     End Sub
     ''' <summary>
+    ''' Keeps a new relay picture of PictureBox5 in ATV-config\Historie1.
+    ''' </summary>
+    Private Sub Check_Picture()
+        Keep_Picture(PictureBox5.Image, "Historie1")
+    End Sub
+
+    ''' <summary>
+    ''' Keeps a new relay picture of PictureBox7 in ATV-config\Historie2.
+    ''' </summary>
+    Private Sub Check_Picture2()
+        Keep_Picture(PictureBox7.Image, "Historie2")
+    End Sub
+
+    ''' <summary>
+    ''' Saves the picture under a time-stamped name where it differs from the last one kept there, with
+    ''' a system sound while SSTV INFO is on.
+    ''' </summary>
+    Private Sub Keep_Picture(ByVal Bild As Image, ByVal Ordner As String)
+        If Bild Is Nothing Then Exit Sub
+        Dim Folder As String = IO.Path.Combine(pfad, "ATV-config", Ordner)
+        Dim Data As New IO.MemoryStream
+        Bild.Save(Data, Imaging.ImageFormat.Jpeg)
+        Dim Kept As String() = IO.Directory.GetFiles(Folder, "*.jpg")
+        If Kept.Length > 0 AndAlso ReadAllBytes(Kept.Max).SequenceEqual(Data.ToArray) Then Exit Sub
+        WriteAllBytes(IO.Path.Combine(Folder, Now.ToString("yyyyMMdd_HHmmss") & ".jpg"), Data.ToArray)
+        If Label16.Text = "SSTV  INFO  EIN" Then SystemSounds.Asterisk.Play()
+    End Sub
+
+    ''' <summary>
     ''' Marks the normal view as active without moving or resizing the player.
     ''' </summary>
     Private Sub Splitter_Clear()

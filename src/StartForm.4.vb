@@ -6,7 +6,7 @@ Imports AxSKYPE4COMLib
 Partial Public Class StartForm
     Inherits System.Windows.Forms.Form
 
-    Dim pfad
+    Dim pfad = My.Computer.FileSystem.SpecialDirectories.MyDocuments
     Dim Ram_width As Integer
     Dim Ram_Height As Integer
     Dim Ram_Top As Integer
@@ -188,6 +188,38 @@ Partial Public Class StartForm
     End Sub
 
     ''' <summary>
+    ''' Back from full screen or the compact view to the normal 601 x 487 layout.
+    ''' </summary>
+    Private Sub NormalScreen()
+        Me.Fullsreen = False
+        MiniStyle = False
+        Me.WindowState = FormWindowState.Normal
+        Me.FormBorderStyle = Windows.Forms.FormBorderStyle.Sizable
+        Me.ControlBox = True
+        Me.ShowIcon = True
+        Me.MinimizeBox = True
+        Me.MaximumSize = New System.Drawing.Point(601, 487)
+        Me.Height = 487
+        Me.Width = 601
+        Me.Text = " ATV Player Version " & Version & " by VALSAVIO / MELLERO "
+        GroupBox2.Visible = True
+        GroupBox2.Left = 492
+        GroupBox3.Left = -2
+        GroupBox4.Left = -2
+        GroupBox3.Visible = Button13.Text <> "Bank 2"
+        GroupBox4.Visible = Button13.Text = "Bank 2"
+        Label12.Visible = True
+        PictureBox11.Size = New System.Drawing.Point(490, 396)
+        PictureBox11.Image = Form4.PictureBox2.Image
+        PictureBox12.Image = Form4.PictureBox2.Image
+        PictureBox16.Image = Form4.PictureBox2.Image
+        AxVLCPlugin21.Left = 0
+        AxVLCPlugin21.Top = -2
+        AxVLCPlugin21.Height = 396
+        AxVLCPlugin21.Width = 488
+    End Sub
+
+    ''' <summary>
     ''' Form2 opens with Button3 marked lime green and the other three reset to white.
     ''' </summary>
     Private Sub Label4_Click(sender As System.Object, e As System.EventArgs) Handles Label4.Click
@@ -235,10 +267,32 @@ Partial Public Class StartForm
         Process.Start(pfad & "\ATV-config\i_view32.exe", pfad & "\ATV-config\Historie1 /thumbs")
     End Sub
 
-    Private Sub Button37_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button37_Click(sender As System.Object, e As System.EventArgs) Handles Button37.Click
         Process.Start(pfad & "\ATV-config\i_view32.exe", pfad & "\ATV-config\Historie2 /thumbs")
     End Sub
 
+
+    ''' <summary>
+    ''' Captions of Form3's Button1-Button4 from USB_Config.ini.
+    ''' </summary>
+    Friend Sub USB_Bank()
+        Dim USB As String() = IO.File.ReadAllLines(pfad & "\ATV-config\USB_Config.ini")
+        Form3.Button1.Text = USB(0)
+        Form3.Button2.Text = USB(1)
+        Form3.Button3.Text = USB(2)
+        Form3.Button4.Text = USB(3)
+    End Sub
+
+    ''' <summary>
+    ''' Hides the four small pictures and marks the normal view, before one picture is shown full size.
+    ''' </summary>
+    Private Sub Splitter_End()
+        PictureBox5.Visible = False
+        PictureBox6.Visible = False
+        PictureBox7.Visible = False
+        PictureBox8.Visible = False
+        Splitter_Clear()
+    End Sub
 
     ''' <summary>
     ''' These four buttons act only when ButtonRam holds this station text. Splitter_End runs
@@ -391,7 +445,7 @@ Partial Public Class StartForm
     ''' Color equality also compares named-colour identity, so a shade built from ARGB values
     ''' never matches and the click does nothing.
     ''' </summary>
-    Private Sub Label14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label14.Click
         If Me.BackColor = Color.Silver Then
             Me.BackColor = Color.CadetBlue
             Label14.BackColor = Color.CadetBlue
@@ -425,7 +479,7 @@ Partial Public Class StartForm
     ''' <summary>
     ''' Any text other than "SSTV  INFO  EIN" switches back to EIN.
     ''' </summary>
-    Private Sub Label16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label16.Click
 
         If Label16.Text = "SSTV  INFO  EIN" Then
             Label16.Text = "SSTV  INFO  AUS"
@@ -440,7 +494,7 @@ Partial Public Class StartForm
 
     End Sub
 
-    Private Sub PlayControl_Tick(sender As System.Object, e As System.EventArgs)
+    Private Sub PlayControl_Tick(sender As System.Object, e As System.EventArgs) Handles PlayControl.Tick
 
         ' This is reset on every tick, so whatever interval the timer started with applies to
         ' the first tick only. After that, checks run every 10 seconds.
@@ -521,7 +575,7 @@ Partial Public Class StartForm
     ''' <summary>
     ''' Yellow means the encoder is stopped, and a click starts it. Any other colour stops it.
     ''' </summary>
-    Private Sub Button21_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button21_Click(sender As System.Object, e As System.EventArgs) Handles Button21.Click
         On Error Resume Next
         If Button21.BackColor = Color.Yellow Then
 
@@ -585,7 +639,9 @@ Partial Public Class StartForm
 
     End Sub
 
-    Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs)
+    Private Declare Function ShowWindow Lib "user32" (ByVal hWnd As IntPtr, ByVal nCmdShow As Integer) As Boolean
+
+    Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs) Handles Timer1.Tick
         On Error Resume Next
 
         Dim hd As IntPtr
@@ -605,7 +661,7 @@ Partial Public Class StartForm
     ''' <summary>
     ''' Only red or lime-green buttons open the dial-up dialog. Any other colour does nothing.
     ''' </summary>
-    Private Sub Button22_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button22_Click(sender As System.Object, e As System.EventArgs) Handles Button22.Click
         If Button22.BackColor = Color.Red Then System.Diagnostics.Process.Start("rasphone.exe")
         If Button22.BackColor = Color.LimeGreen Then System.Diagnostics.Process.Start("rasphone.exe")
     End Sub
@@ -613,7 +669,7 @@ Partial Public Class StartForm
     ''' <summary>
     ''' The label text follows the new TopMost state.
     ''' </summary>
-    Private Sub Label13_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Label13_Click(sender As System.Object, e As System.EventArgs) Handles Label13.Click
         If Me.TopMost = False Then
             Me.TopMost = True
             Label13.Text = "OnTop EIN "

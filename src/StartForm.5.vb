@@ -20,7 +20,7 @@ Partial Public Class StartForm
     ''' After the click, Button13.Text names the bank now shown. Any other text leaves everything
     ''' unchanged.
     ''' </summary>
-    Private Sub Button20_Click(sender As Object, e As EventArgs)
+    Private Sub Button20_Click(sender As Object, e As EventArgs) Handles Button20.Click
 
         Button_Clear()
         Button13.Image = PictureBox13.Image
@@ -500,12 +500,12 @@ Partial Public Class StartForm
         End If
     End Sub
 
-    Private Sub Button19_Click(sender As Object, e As EventArgs)
+    Private Sub Button19_Click(sender As Object, e As EventArgs) Handles Button19.Click
         Button13.PerformClick()
     End Sub
 
 
-    Private Sub TrackBar1_Scroll_1(sender As System.Object, e As System.EventArgs)
+    Private Sub TrackBar1_Scroll_1(sender As System.Object, e As System.EventArgs) Handles TrackBar1.Scroll
         Dim value As Integer = TrackBar1.Value
         Dim delta As Integer
         Dim p As Integer
@@ -535,7 +535,7 @@ Partial Public Class StartForm
     End Sub
 
 
-    Private Sub Timer4_Tick(sender As System.Object, e As System.EventArgs)
+    Private Sub Timer4_Tick(sender As System.Object, e As System.EventArgs) Handles Timer4.Tick
         On Error Resume Next
         ' Raises SysVolume by 2 per tick until it passes 96. Starting from 0, that takes 49 ticks,
         ' ending at 98. TrackBar1.Maximum must be at least 100 for the final assignment. Any error
@@ -552,24 +552,24 @@ Partial Public Class StartForm
     End Sub
 
 
-    Private Sub Label18_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Label18_Click(sender As System.Object, e As System.EventArgs) Handles Label18.Click
         ' VLC channel modes used here: 1 is stereo, 3 is left, 4 is right. Button14's image shows
         ' the mode chosen.
         AxVLCPlugin21.audio.channel = 1
         Button14.Image = PictureBox3.Image
     End Sub
 
-    Private Sub Label22_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Label22_Click(sender As System.Object, e As System.EventArgs) Handles Label22.Click
         AxVLCPlugin21.audio.channel = 4
         Button14.Image = PictureBox18.Image
     End Sub
 
-    Private Sub Label23_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Label23_Click(sender As System.Object, e As System.EventArgs) Handles Label23.Click
         AxVLCPlugin21.audio.channel = 3
         Button14.Image = PictureBox19.Image
     End Sub
 
-    Private Sub Timer6_Tick(sender As System.Object, e As System.EventArgs)
+    Private Sub Timer6_Tick(sender As System.Object, e As System.EventArgs) Handles Timer6.Tick
         ' One-shot: with Spit_Count 3 or 4 it clicks the matching split button. Any other value
         ' only shows the player.
         If Spit_Count = 3 Then
@@ -586,7 +586,7 @@ Partial Public Class StartForm
 
     End Sub
 
-    Private Sub Timer7_Tick(sender As System.Object, e As System.EventArgs)
+    Private Sub Timer7_Tick(sender As System.Object, e As System.EventArgs) Handles Timer7.Tick
 
         Dim State As Int32
 
@@ -633,12 +633,30 @@ Partial Public Class StartForm
         Mikro_Farbe()
     End Sub
 
+    ''' <summary>
+    ''' Button23 shows the microphone: Red live, DarkKhaki muted.
+    ''' </summary>
     Private Sub Mikro_Farbe()
-
+        If Mike_Mute Then
+            Button23.BackColor = Color.DarkKhaki
+        Else
+            Button23.BackColor = Color.Red
+        End If
     End Sub
 
+    ''' <summary>
+    ''' One press of the volume-up key.
+    ''' </summary>
+    Private Sub Lauter()
+        keybd_event(175, 0, 0, 0)
+    End Sub
 
-    Private Sub Button23_Paint(sender As System.Object, e As System.Windows.Forms.PaintEventArgs)
+    Private Declare Function SendMessageW Lib "user32" (ByVal hWnd As IntPtr, ByVal Msg As Integer, ByVal wParam As IntPtr, ByVal lParam As IntPtr) As IntPtr
+    Private Declare Sub keybd_event Lib "user32" (ByVal bVk As Byte, ByVal bScan As Byte, ByVal dwFlags As Integer, ByVal dwExtraInfo As Integer)
+    Private Declare Function GetAsyncKeyState Lib "user32" (ByVal vKey As Integer) As Short
+
+
+    Private Sub Button23_Paint(sender As System.Object, e As System.Windows.Forms.PaintEventArgs) Handles Button23.Paint
         Dim myButton As New Drawing2D.GraphicsPath
         ' The button is clipped to a 20-pixel circle at offset (10, 10), so it must be at least 30
         ' by 30 pixels to show the whole circle. Clicks outside the circle do not reach it.
@@ -648,7 +666,7 @@ Partial Public Class StartForm
     ''' <summary>
     ''' Ignored until NSV has been started (Button21 no longer Yellow).
     ''' </summary>
-    Private Sub Button23_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button23_Click(sender As System.Object, e As System.EventArgs) Handles Button23.Click
         If Button21.BackColor = Color.Yellow Then
             Exit Sub
         End If
@@ -675,12 +693,12 @@ Partial Public Class StartForm
 
     End Sub
 
-    Private Sub Timer8_Tick(sender As System.Object, e As System.EventArgs)
+    Private Sub Timer8_Tick(sender As System.Object, e As System.EventArgs) Handles Timer8.Tick
         ' One-shot timer: it disables itself on its first tick.
         Timer8.Enabled = False
     End Sub
 
-    Private Sub Timer9_Tick(sender As System.Object, e As System.EventArgs)
+    Private Sub Timer9_Tick(sender As System.Object, e As System.EventArgs) Handles Timer9.Tick
         Timer9.Enabled = False
     End Sub
 

@@ -11,14 +11,16 @@ Imports Microsoft.Win32
 Partial Public Class StartForm
     Inherits System.Windows.Forms.Form
 
+    Dim lines() As String   'Config.ini: Banks 1 to 7, each channel caption and stream address
     Dim lines9() As String  'Enthält die Aufnahmebefehle
+    Dim lines10() As String 'NETPING.ini: the internet host and the HamNet host
     Dim Internet As Boolean     'Zeigt an ob das Internet funktioniert
     Dim Check_Google As Boolean    'Zeigt an ob Google erreichbar ist
     Dim Play As Boolean         'Läuft der Empfangsvideostream aktuell?
     Dim Skype As Boolean        'Zeigt an ob Skype gestartet wurde
     Dim AudioDefault As Integer     'Audio Vorgabewert
     Dim ProgressValue As Integer    'Audio Live-Wert
-    Dim Version As String       'Enthält die aktuellste Version als String
+    Dim Version As String = My.Application.Info.Version.ToString 'Enthält die aktuellste Version als String
     Dim Version_XP As Boolean       'Zeigt an ob XP usw. oder Windows 7
     Dim Skype_Exsist As Boolean 'gibt an ob Skype auf dem Rechner vorhanden ist
     Dim regkey As RegistryKey   'Windows Registery Eintrag für Skype
@@ -264,7 +266,8 @@ Partial Public Class StartForm
             Timer1.Start()
         End If
     End Sub
-    Private Sub StartForm_Load(sender As Object, e As EventArgs)
+    Private Sub StartForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Load_Config()
         ping_evlerel()
         ping_internet()
         ' AudioDefault is set before it is copied into the player volume, the live value and the
@@ -304,6 +307,7 @@ Partial Public Class StartForm
             End If
             '   En check of Skype  op onze computer staat geinstalleerd.
             '   Zoja, de waarde "Exsist" wordt gezet op true.
+            regkey = Registry.CurrentUser.OpenSubKey("Software\Skype\Phone")
             If regkey Is Nothing Then
                 ' regkey is only checked on the online path. Offline, Skype_Exsist keeps its
                 ' earlier value.
@@ -375,6 +379,61 @@ Partial Public Class StartForm
         SysVolume = 100
 
 
+    End Sub
+
+    ''' <summary>
+    ''' Reads the four config files of My Documents\ATV-config, one entry a line.
+    ''' </summary>
+    Friend Sub Load_Config()
+        lines = IO.File.ReadAllLines(pfad & "\ATV-config\Config.ini")
+        lines9 = IO.File.ReadAllLines(pfad & "\ATV-config\HAMNET.ini")
+        lines10 = IO.File.ReadAllLines(pfad & "\ATV-config\NETPING.ini")
+        lines11 = IO.File.ReadAllLines(pfad & "\ATV-config\SKYPE.ini")
+    End Sub
+
+    Private Sub ping_internet()
+        Try
+            Check_Google = My.Computer.Network.Ping(lines10(0))
+        Catch ex As Exception
+            Check_Google = False
+        End Try
+    End Sub
+
+    Private Sub ping_evlerel()
+        Try
+            EVLEREL = My.Computer.Network.Ping(lines10(1))
+        Catch ex As Exception
+            EVLEREL = False
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Start bank with Skype: captions, background pictures and title.
+    ''' </summary>
+    Private Sub StartForm_Load_1()
+        Bank()
+        PictureBox11.Image = Form4.PictureBox2.Image
+        PictureBox12.Image = Form4.PictureBox2.Image
+        PictureBox16.Image = Form4.PictureBox2.Image
+        Me.Text = " ATV Player Version " & Version & " by VALSAVIO / MELLERO "
+    End Sub
+
+    ''' <summary>
+    ''' Start bank without Skype: as StartForm_Load_1, the call buttons disabled and the hint shown.
+    ''' </summary>
+    Private Sub StartForm_Load_2()
+        StartForm_Load_1()
+        Button17.Enabled = False
+        Button18.Enabled = False
+        Button39.Enabled = False
+        Button40.Enabled = False
+        Label2.Visible = True
+    End Sub
+
+    Private Sub Stop_NSV()
+        For Each NSV As Process In Process.GetProcessesByName("NSVenc")
+            NSV.Kill()
+        Next
     End Sub
 
 

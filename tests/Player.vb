@@ -1,0 +1,127 @@
+Imports System.Reflection
+Imports System.Threading
+
+''' <summary>
+''' Runs the player as the program joins it: its default forms, new on a thread of each test's own, over a
+''' fresh copy of the sample config folder in the test home folder; message boxes are answered and their
+''' captions kept.
+''' </summary>
+Friend Module Player
+    Friend ReadOnly Home As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal)
+    Friend ReadOnly Config As String = Path.Combine(Home, "ATV-config")
+    Friend ReadOnly Captions As New List(Of String)
+    Private ReadOnly Sample As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../ATV-config"))
+    Private ReadOnly SkypeKey As String = Path.Combine(Home, ".mono/registry/CurrentUser/software/skype/phone")
+    Private ReadOnly StandIns As String() = {"Skype", "nsvenc", "rasphone", "i_view32", "xdg-open"}
+
+    ''' <summary>Skype installed (its registry key) or not; an optional change to the config files before the start.</summary>
+    Sub Run(body As Action(Of StartForm), Optional skype As Boolean = False, Optional answer As DialogResult = DialogResult.OK, Optional setup As Action = Nothing)
+        If Directory.Exists(Config) Then Directory.Delete(Config, True)
+        For Each file In Directory.GetFiles(Sample, "*", SearchOption.AllDirectories)
+            Dim target = Path.Combine(Config, file.Substring(Sample.Length + 1))
+            Directory.CreateDirectory(Path.GetDirectoryName(target))
+            IO.File.Copy(file, target)
+        Next
+        IO.File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "i_view32.exe"), Path.Combine(Config, "i_view32.exe"))
+        If skype Then Directory.CreateDirectory(SkypeKey) Else If Directory.Exists(SkypeKey) Then Directory.Delete(SkypeKey, True)
+        If setup IsNot Nothing Then setup()
+        Captions.Clear()
+        Dim failure As Exception = Nothing
+        Dim ui As New Thread(
+            Sub()
+                Dim answering As New System.Windows.Forms.Timer With {.Interval = 50}
+                AddHandler answering.Tick,
+                    Sub()
+                        For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType.Name = "MessageBoxForm").ToList
+                            Captions.Add(box.Text)
+                            box.DialogResult = answer
+                        Next
+                    End Sub
+                answering.Start()
+                Try
+                    Dim form = ATV_Player3.My.MyProject.Forms.StartForm
+                    form.Show()
+                    Application.DoEvents()
+                    body(form)
+                Catch ex As Exception
+                    failure = ex
+                Finally
+                    answering.Stop()
+                    For Each open In Application.OpenForms.Cast(Of Form).ToList
+                        open.Dispose()
+                    Next
+                End Try
+            End Sub)
+        ui.SetApartmentState(ApartmentState.STA)
+        ui.Start()
+        ui.Join()
+        For Each name In StandIns
+            For Each standIn In Process.GetProcessesByName(name)
+                standIn.Kill()
+                standIn.WaitForExit()
+            Next
+        Next
+        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+    End Sub
+
+    ''' <summary>Raises a control's Click as a user's click does, whatever kind of control it is.</summary>
+    Sub Click(control As Control)
+        Invoke(control, "OnClick", EventArgs.Empty)
+    End Sub
+
+    Sub Tick(timer As System.Windows.Forms.Timer)
+        Invoke(timer, "OnTick", EventArgs.Empty)
+    End Sub
+
+    Sub Press(button As Control, down As Boolean)
+        Invoke(button, If(down, "OnMouseDown", "OnMouseUp"), New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+    End Sub
+
+    Private Sub Invoke(target As Object, method As String, args As EventArgs)
+        target.GetType.GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, {args})
+    End Sub
+
+    ''' <summary>A private field of the form, read or (with a value) set.</summary>
+    Function Field(form As StartForm, name As String) As Object
+        Return GetType(StartForm).GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(form)
+    End Function
+
+    Sub SetField(form As StartForm, name As String, value As Object)
+        GetType(StartForm).GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(form, value)
+    End Sub
+
+    ''' <summary>Waits until the clock's seconds match, as the player's Mid(TimeOfDay) tests read them.</summary>
+    Sub WaitForSecond(matches As Func(Of String, Boolean))
+        Do Until matches(Format(TimeOfDay, "ss"))
+            Thread.Sleep(100)
+        Loop
+    End Sub
+
+    ''' <summary>The lines that the user32 stand-in writes to standard error while the action runs.</summary>
+    Function User32Lines(action As Action) As String()
+        Dim log = Path.GetTempFileName
+        Using file As New FileStream(log, FileMode.Create)
+            Dim saved = dup(2)
+            dup2(file.SafeFileHandle.DangerousGetHandle.ToInt32, 2)
+            Try
+                action()
+            Finally
+                dup2(saved, 2)
+                close(saved)
+            End Try
+        End Using
+        Return IO.File.ReadAllLines(log).Where(Function(l) l.StartsWith("user32")).ToArray
+    End Function
+
+    Private Declare Function dup Lib "libc" (fd As Integer) As Integer
+    Private Declare Function dup2 Lib "libc" (fd As Integer, target As Integer) As Integer
+    Private Declare Function close Lib "libc" (fd As Integer) As Integer
+
+    Function Running(name As String) As Process
+        Return Process.GetProcessesByName(name).FirstOrDefault
+    End Function
+
+    Function CommandLine(process As Process) As String
+        Return IO.File.ReadAllText("/proc/" & process.Id & "/cmdline").Replace(ChrW(0), " ").Trim
+    End Function
+End Module
