@@ -408,17 +408,23 @@ Partial Public Class StartForm
     Friend Sub Bank()
         If Microsoft.VisualBasic.Left(Button13.Text, 5) <> "Bank " Then Exit Sub
         Dim First As Integer = (CInt(Mid(Button13.Text, 6)) - 1) * 24
-        For Nr As Integer = 1 To 12
-            GroupBox2.Controls("Button" & Nr).Text = lines(First + (Nr - 1) * 2)
+        For Nr As Integer = 0 To 11
+            Kanaele(Nr).Text = lines(First + Nr * 2)
         Next
     End Sub
+
+    ''' <summary>
+    ''' The channel buttons Button1-Button12.
+    ''' </summary>
+    Private Function Kanaele() As Button()
+        Return {Button1, Button2, Button3, Button4, Button5, Button6, Button7, Button8, Button9, Button10, Button11, Button12}
+    End Function
 
     ''' <summary>
     ''' Removes the selection marker from Button1-Button13 and the LimeGreen from Button1-Button12.
     ''' </summary>
     Private Sub Button_Clear()
-        For Nr As Integer = 1 To 12
-            Dim Kanal As Button = GroupBox2.Controls("Button" & Nr)
+        For Each Kanal As Button In Kanaele()
             Kanal.Image = Nothing
             Kanal.BackColor = SystemColors.Control
             Kanal.UseVisualStyleBackColor = True

@@ -13,6 +13,7 @@ Friend Module Player
     Private ReadOnly Sample As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../ATV-config"))
     Private ReadOnly SkypeKey As String = Path.Combine(Home, ".mono/registry/CurrentUser/software/skype/phone")
     Private ReadOnly StandIns As String() = {"Skype", "nsvenc", "rasphone", "i_view32", "xdg-open"}
+    Private Const Hidden As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
 
     ''' <summary>Skype installed (its registry key) or not; an optional change to the config files before the start.</summary>
     Sub Run(body As Action(Of StartForm), Optional skype As Boolean = False, Optional answer As DialogResult = DialogResult.OK, Optional setup As Action = Nothing)
@@ -38,8 +39,8 @@ Friend Module Player
                         Next
                     End Sub
                 answering.Start()
+                Dim form = ATV_Player3.My.MyProject.Forms.StartForm
                 Try
-                    Dim form = ATV_Player3.My.MyProject.Forms.StartForm
                     form.Show()
                     Application.DoEvents()
                     body(form)
@@ -47,6 +48,7 @@ Friend Module Player
                     failure = ex
                 Finally
                     answering.Stop()
+                    CType(Field(form, "regkey"), Microsoft.Win32.RegistryKey)?.Close()
                     For Each open In Application.OpenForms.Cast(Of Form).ToList
                         open.Dispose()
                     Next
@@ -66,34 +68,40 @@ Friend Module Player
 
     ''' <summary>Raises a control's Click as a user's click does, whatever kind of control it is.</summary>
     Sub Click(control As Control)
-        Invoke(control, "OnClick", EventArgs.Empty)
+        Raise(control, "OnClick")
     End Sub
 
     Sub Tick(timer As System.Windows.Forms.Timer)
-        Invoke(timer, "OnTick", EventArgs.Empty)
+        Raise(timer, "OnTick")
     End Sub
 
     Sub Press(button As Control, down As Boolean)
-        Invoke(button, If(down, "OnMouseDown", "OnMouseUp"), New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+        Raise(button, If(down, "OnMouseDown", "OnMouseUp"), New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
     End Sub
 
-    Private Sub Invoke(target As Object, method As String, args As EventArgs)
-        target.GetType.GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, {args})
+    ''' <summary>Raises an event through the object's own On... method.</summary>
+    Sub Raise(target As Object, method As String, Optional args As EventArgs = Nothing)
+        args = If(args, EventArgs.Empty)
+        target.GetType.GetMethod(method, Hidden, Nothing, {args.GetType}, Nothing).Invoke(target, {args})
     End Sub
 
-    ''' <summary>A private field of the form, read or (with a value) set.</summary>
-    Function Field(form As StartForm, name As String) As Object
-        Return GetType(StartForm).GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(form)
+    ''' <summary>A private field of a form.</summary>
+    Function Field(form As Object, name As String) As Object
+        Return form.GetType.GetField(name, Hidden).GetValue(form)
     End Function
 
     Sub SetField(form As StartForm, name As String, value As Object)
-        GetType(StartForm).GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(form, value)
+        GetType(StartForm).GetField(name, Hidden).SetValue(form, value)
     End Sub
+
+    Function CallPrivate(form As StartForm, name As String, ParamArray args As Object()) As Object
+        Return GetType(StartForm).GetMethod(name, Hidden).Invoke(form, args)
+    End Function
 
     ''' <summary>Waits until the clock's seconds match, as the player's Mid(TimeOfDay) tests read them.</summary>
     Sub WaitForSecond(matches As Func(Of String, Boolean))
         Do Until matches(Format(TimeOfDay, "ss"))
-            Thread.Sleep(100)
+            Thread.Sleep(50)
         Loop
     End Sub
 
@@ -116,6 +124,7 @@ Friend Module Player
     Private Declare Function dup Lib "libc" (fd As Integer) As Integer
     Private Declare Function dup2 Lib "libc" (fd As Integer, target As Integer) As Integer
     Private Declare Function close Lib "libc" (fd As Integer) As Integer
+    Declare Sub keybd_event Lib "user32" (bVk As Byte, bScan As Byte, dwFlags As Integer, dwExtraInfo As Integer)
 
     Function Running(name As String) As Process
         Return Process.GetProcessesByName(name).FirstOrDefault
@@ -124,4 +133,9 @@ Friend Module Player
     Function CommandLine(process As Process) As String
         Return IO.File.ReadAllText("/proc/" & process.Id & "/cmdline").Replace(ChrW(0), " ").Trim
     End Function
+
+    ''' <summary>NETPING.ini naming hosts that can't be reached.</summary>
+    Sub Offline()
+        IO.File.WriteAllLines(Path.Combine(Config, "NETPING.ini"), {"offline.invalid", "offline.invalid"})
+    End Sub
 End Module
