@@ -92,7 +92,7 @@ Public Class ChannelAndBankTests
                 Assert.NotNull(Running("nsvenc"))
                 Click(form.Button20)
                 Assert.Equal({"HamNet Betrieb", "Wichtiger Hinweis!"}, Captions)
-                Assert.Null(Running("nsvenc"))
+                Assert.True(Ended("nsvenc"))
                 Assert.True(form.IsDisposed)
             End Sub)
     End Sub

@@ -58,10 +58,12 @@ Friend Module Player
         ui.Start()
         ui.Join()
         For Each name In StandIns
-            For Each standIn In Process.GetProcessesByName(name)
+            Do
+                Dim standIn = Running(name)
+                If standIn Is Nothing Then Exit Do
                 standIn.Kill()
                 standIn.WaitForExit()
-            Next
+            Loop
         Next
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
@@ -126,8 +128,24 @@ Friend Module Player
     Private Declare Function close Lib "libc" (fd As Integer) As Integer
     Declare Sub keybd_event Lib "user32" (bVk As Byte, bScan As Byte, dwFlags As Integer, dwExtraInfo As Integer)
 
+    ''' <summary>A process of that name; Mono names one that a script started by its full path.</summary>
     Function Running(name As String) As Process
-        Return Process.GetProcessesByName(name).FirstOrDefault
+        For Each candidate In Process.GetProcesses
+            Try
+                If (candidate.ProcessName = name Or candidate.ProcessName.EndsWith("/" & name)) AndAlso Not candidate.HasExited Then Return candidate
+            Catch ex As InvalidOperationException
+            End Try
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>True once no process of that name runs, waiting a moment for one that was just ended.</summary>
+    Function Ended(name As String) As Boolean
+        For i = 1 To 20
+            If Running(name) Is Nothing Then Return True
+            Thread.Sleep(100)
+        Next
+        Return False
     End Function
 
     Function CommandLine(process As Process) As String

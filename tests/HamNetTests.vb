@@ -1,0 +1,76 @@
+Public Class HamNetTests
+    <Fact>
+    Sub START_NSV_runs_the_encoder_with_the_channel_parameter_and_STOP_ends_it()
+        Run(Sub(form)
+                Click(form.Button20)
+                Click(form.Button20)
+                Click(form.Button2)
+                Dim log = User32Lines(Sub()
+                                          Click(form.Button21)
+                                          Tick(form.Timer1)
+                                      End Sub)
+                Assert.EndsWith("nsvenc.exe /fr=25 /br=512 /o=ham1-02.nsv /t:headers.txt", CommandLine(Running("nsvenc")))
+                Assert.Contains(log, Function(l) l.StartsWith("user32 ShowWindow") And l.EndsWith(" 6"))
+                Assert.False(form.Timer1.Enabled)
+                Assert.Equal("STOP NSV", form.Button21.Text)
+                Assert.Equal(0, form.AxVLCPlugin21.Volume)
+                Assert.Equal(Color.Red, form.Button23.BackColor)
+                Click(form.Button21)
+                Assert.True(Ended("nsvenc"))
+                Assert.Equal("START NSV", form.Button21.Text)
+                Assert.Equal(Color.Yellow, form.Button21.BackColor)
+                Assert.Equal(80, form.AxVLCPlugin21.Volume)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub The_microphone_toggles_by_Button23_and_right_Ctrl_only_while_sending()
+        Run(Sub(form)
+                Click(form.Button20)
+                Click(form.Button1)
+                Click(form.Button23)
+                Assert.Equal(Color.DarkKhaki, form.Button23.BackColor)
+                Click(form.Button21)
+                Assert.Single(User32Lines(Sub() Click(form.Button23)), Function(l) l.StartsWith("user32 SendMessageW 0x319 0x180000"))
+                Assert.Equal(Color.DarkKhaki, form.Button23.BackColor)
+                Assert.True(Field(form, "Mike_Mute"))
+                keybd_event(163, 0, 0, 0)
+                Dim log = User32Lines(Sub() Tick(form.Timer7))
+                keybd_event(163, 0, 2, 0)
+                Assert.Single(log, Function(l) l.StartsWith("user32 SendMessageW 0x319 0x180000"))
+                Assert.Equal(Color.Red, form.Button23.BackColor)
+                Assert.False(Field(form, "Mike_Mute"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub Offline_the_HAM_banks_enable_only_the_step_to_the_other_HAM_bank()
+        Run(Sub(form)
+                Click(form.Button20)
+                Tick(form.Timer7)
+                Assert.True(form.Button20.Enabled)
+                Assert.False(form.Button19.Enabled)
+                Click(form.Button20)
+                Tick(form.Timer7)
+                Assert.True(form.Button19.Enabled)
+                Assert.False(form.Button20.Enabled)
+                Click(form.Button19)
+                Assert.Equal("HAM-2", form.Button13.Text)
+                Assert.Equal("HAM-2 K01", form.Button1.Text)
+            End Sub, setup:=AddressOf Offline)
+    End Sub
+
+    <Fact>
+    Sub Button22_opens_the_dial_up_in_red_or_lime_green_only()
+        Run(Sub(form)
+                Click(form.Button20)
+                Click(form.Button22)
+                Assert.NotNull(Running("rasphone"))
+                Running("rasphone").Kill()
+                form.Button22.BackColor = Color.Silver
+                Click(form.Button22)
+                Threading.Thread.Sleep(200)
+                Assert.Null(Running("rasphone"))
+            End Sub)
+    End Sub
+End Class
