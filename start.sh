@@ -11,7 +11,7 @@ export MONO_IOMAP=all PATH="$PWD/$out:$PATH"
 if [ "$1" = test ]; then
     runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
     export HOME=$(mktemp -d)
-    exec xvfb-run -a mono --debug "$runner" tests/bin/Debug/net48/ATVPlayer3.Tests.dll -parallel none -noshadow $XUNIT_OPTIONS
+    exec xvfb-run -a mono "$runner" tests/bin/Debug/net48/ATVPlayer3.Tests.dll -parallel none -noshadow $XUNIT_OPTIONS
 fi
 [ -d "$HOME/ATV-config" ] || cp -r ATV-config "$HOME/ATV-config"
 cp $out/i_view32.exe "$HOME/ATV-config/i_view32.exe"

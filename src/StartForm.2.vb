@@ -426,7 +426,7 @@ Partial Public Class StartForm
     Private Sub Button_Clear()
         For Each Kanal As Button In Kanaele()
             Kanal.Image = Nothing
-            Kanal.BackColor = SystemColors.Control
+            Kanal.ResetBackColor()
             Kanal.UseVisualStyleBackColor = True
         Next
         Button13.Image = Nothing

@@ -1027,8 +1027,6 @@ Partial Class StartForm
         '
         'StartForm
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.Silver
         Me.ClientSize = New System.Drawing.Size(585, 448)
         Me.Controls.Add(Me.GroupBox1)

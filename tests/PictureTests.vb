@@ -10,23 +10,22 @@ Public Class PictureTests
         Sub New()
             Listener.Prefixes.Add("http://*:" & Port & "/")
             Listener.Start()
-            Dim serving As New Threading.Thread(
-                Sub()
-                    While Listener.IsListening
-                        Try
-                            Dim context = Listener.GetContext
-                            Using picture As New Bitmap(32, 24), data As New MemoryStream
-                                Graphics.FromImage(picture).Clear(Color.FromArgb(context.Request.Url.AbsolutePath.GetHashCode Or &HFF000000))
-                                picture.Save(data, Imaging.ImageFormat.Jpeg)
-                                context.Response.OutputStream.Write(data.ToArray, 0, data.Length)
-                            End Using
-                            context.Response.Close()
-                        Catch ex As Exception
-                        End Try
-                    End While
-                End Sub) With {.IsBackground = True}
-            serving.Start()
+            Listener.BeginGetContext(AddressOf Serve, Nothing)
             WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:" & Port & "/")
+        End Sub
+
+        Private Sub Serve(request As IAsyncResult)
+            Try
+                Dim context = Listener.EndGetContext(request)
+                Listener.BeginGetContext(AddressOf Serve, Nothing)
+                Using picture As New Bitmap(32, 24), data As New MemoryStream
+                    Graphics.FromImage(picture).Clear(Color.FromArgb(context.Request.Url.AbsolutePath.GetHashCode Or &HFF000000))
+                    picture.Save(data, Imaging.ImageFormat.Jpeg)
+                    context.Response.OutputStream.Write(data.ToArray, 0, data.Length)
+                End Using
+                context.Response.Close()
+            Catch ex As Exception
+            End Try
         End Sub
 
         Sub Dispose() Implements IDisposable.Dispose
