@@ -445,7 +445,7 @@ Partial Public Class StartForm
         sender.Image = PictureBox3.Image
         ButtonRam = sender.Text
         If Button13.Text = "Bank 2" Then Exit Sub
-        ChannelRam = CInt(Mid(sender.Name, 7))
+        ChannelRam = Array.IndexOf(Kanaele(), sender) + 1
         If Button13.Text = "HAM-1" Or Button13.Text = "HAM-2" Then
             BankRam = If(Button13.Text = "HAM-1", 8, 9)
             Adresse = lines9((BankRam - 8) * 36 + (ChannelRam - 1) * 3 + 1)

@@ -392,20 +392,23 @@ Partial Public Class StartForm
     End Sub
 
     Private Sub ping_internet()
-        Try
-            Check_Google = My.Computer.Network.Ping(lines10(0))
-        Catch ex As Exception
-            Check_Google = False
-        End Try
+        Check_Google = Erreichbar(0)
     End Sub
 
     Private Sub ping_evlerel()
-        Try
-            EVLEREL = My.Computer.Network.Ping(lines10(1))
-        Catch ex As Exception
-            EVLEREL = False
-        End Try
+        EVLEREL = Erreichbar(1)
     End Sub
+
+    ''' <summary>
+    ''' Pings the host of that NETPING.ini line; False where the ping fails.
+    ''' </summary>
+    Private Function Erreichbar(ByVal Zeile As Integer) As Boolean
+        Try
+            Return My.Computer.Network.Ping(lines10(Zeile))
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
 
     ''' <summary>
     ''' Start bank with Skype: captions, background pictures and title.
