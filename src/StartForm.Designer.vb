@@ -282,6 +282,9 @@ Partial Class StartForm
         '
         'Transparentes_label1
         '
+        Me.Transparentes_label1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.Transparentes_label1.Location = New System.Drawing.Point(0, 0)
         Me.Transparentes_label1.Name = "Transparentes_label1"
         Me.Transparentes_label1.Size = New System.Drawing.Size(490, 376)
@@ -296,6 +299,9 @@ Partial Class StartForm
         '
         'AxVLCPlugin21
         '
+        Me.AxVLCPlugin21.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.AxVLCPlugin21.Location = New System.Drawing.Point(1, -2)
         Me.AxVLCPlugin21.Name = "AxVLCPlugin21"
         Me.AxVLCPlugin21.Size = New System.Drawing.Size(490, 396)
@@ -360,7 +366,7 @@ Partial Class StartForm
         Me.Label1.BackColor = System.Drawing.Color.Silver
         Me.Label1.Location = New System.Drawing.Point(0, 394)
         Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(440, 13)
+        Me.Label1.Size = New System.Drawing.Size(440, 14)
         Me.Label1.TabIndex = 18
         Me.Label1.Text = "               Splitter                         Volume                Mute                    Call via Skype               "
         '
@@ -369,7 +375,7 @@ Partial Class StartForm
         Me.Label12.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label12.Location = New System.Drawing.Point(440, 394)
         Me.Label12.Name = "Label12"
-        Me.Label12.Size = New System.Drawing.Size(50, 13)
+        Me.Label12.Size = New System.Drawing.Size(50, 14)
         Me.Label12.TabIndex = 19
         Me.Label12.Text = "Menü"
         '
@@ -1033,6 +1039,11 @@ Partial Class StartForm
         Me.Controls.Add(Me.TrackBar1)
         Me.Controls.Add(Me.Label15)
         Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.Label12)
+        Me.Controls.Add(Me.GroupBox3)
+        Me.Controls.Add(Me.GroupBox4)
+        Me.Controls.Add(Me.GroupBox2)
         Me.Controls.Add(Me.Transparentes_label1)
         Me.Controls.Add(Me.Transparentes_label2)
         Me.Controls.Add(Me.AxVLCPlugin21)
@@ -1042,11 +1053,6 @@ Partial Class StartForm
         Me.Controls.Add(Me.PictureBox7)
         Me.Controls.Add(Me.PictureBox8)
         Me.Controls.Add(Me.PictureBox11)
-        Me.Controls.Add(Me.Label1)
-        Me.Controls.Add(Me.Label12)
-        Me.Controls.Add(Me.GroupBox3)
-        Me.Controls.Add(Me.GroupBox4)
-        Me.Controls.Add(Me.GroupBox2)
         Me.Controls.Add(Me.PictureBox2)
         Me.Controls.Add(Me.PictureBox3)
         Me.Controls.Add(Me.PictureBox10)

@@ -1,6 +1,7 @@
 ' Stand-in for the VLC player control (AxAXVLC.AxVLCPlugin2), a renderer that can't be had here: a plain
 ' Control that keeps the playlist, the input state and the audio settings the player sets, and paints
-' the address it plays and its state as a line of text. It decodes and shows no video.
+' its state, the address it plays and the audio settings (volume, channel, mute) as a line of text. It
+' decodes and shows no video.
 Namespace AxAXVLC
 
     Public Class AxVLCPlugin2
@@ -8,7 +9,7 @@ Namespace AxAXVLC
 
         Public ReadOnly input As New VlcInput(Me)
         Public ReadOnly playlist As New VlcPlaylist(input)
-        Public ReadOnly audio As New VlcAudio
+        Public ReadOnly audio As New VlcAudio(Me)
         Public ReadOnly mediaDescription As New VlcMediaDescription(playlist)
 
         Public Sub New()
@@ -29,7 +30,9 @@ Namespace AxAXVLC
         ''' <summary>One line at the bottom edge, the part that the player's overlay label leaves free.</summary>
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
             MyBase.OnPaint(e)
-            Dim shown As String = "VLC stand-in, state " & input.state & If(input.state = 3, " playing ", " ") & playlist.Current
+            Dim channelName As String = If(audio.channel = 1, "stereo", If(audio.channel = 3, "left", If(audio.channel = 4, "right", "channel " & audio.channel)))
+            Dim shown As String = ("state " & input.state & If(input.state = 3, " playing ", " ") & playlist.Current).TrimEnd() &
+                ", volume " & audio.Volume & ", " & channelName & If(audio.mute, ", mute", "")
             e.Graphics.DrawString(shown, Font, Brushes.White, 4, Height - 17)
         End Sub
     End Class
@@ -92,10 +95,45 @@ Namespace AxAXVLC
     End Class
 
     Public Class VlcAudio
-        Public Volume As Integer
-        Public mute As Boolean
+        Private ReadOnly Owner As Control
+        Private VolumeValue As Integer
+        Private MuteValue As Boolean
+        Private ChannelValue As Integer = 1
+
+        Friend Sub New(owner As Control)
+            Me.Owner = owner
+        End Sub
+
+        Public Property Volume As Integer
+            Get
+                Return VolumeValue
+            End Get
+            Set(value As Integer)
+                VolumeValue = value
+                Owner.Invalidate()
+            End Set
+        End Property
+
+        Public Property mute As Boolean
+            Get
+                Return MuteValue
+            End Get
+            Set(value As Boolean)
+                MuteValue = value
+                Owner.Invalidate()
+            End Set
+        End Property
+
         ''' <summary>1 stereo, 3 left, 4 right.</summary>
-        Public channel As Integer = 1
+        Public Property channel As Integer
+            Get
+                Return ChannelValue
+            End Get
+            Set(value As Integer)
+                ChannelValue = value
+                Owner.Invalidate()
+            End Set
+        End Property
     End Class
 
     Public Class VlcMediaDescription

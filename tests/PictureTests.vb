@@ -87,6 +87,8 @@ Public Class PictureTests
                 Click(form.Button25)
                 Assert.Equal(New Rectangle(-180, -20, 1440, 820), form.AxVLCPlugin21.Bounds)
                 Assert.Equal(Color.Lime, form.Button25.BackColor)
+                Dim normal = New Rectangle(form.GroupBox3.Left + form.Button29.Left, form.GroupBox3.Top + form.Button29.Top, form.Button29.Width, form.Button29.Height)
+                Assert.Same(form.GroupBox3, form.GetChildAtPoint(New Point(normal.X + normal.Width \ 2, normal.Y + normal.Height \ 2)))
                 Click(form.Button26)
                 Assert.Equal(New Rectangle(-790, -20, 1590, 820), form.AxVLCPlugin21.Bounds)
                 Click(form.Button27)

@@ -25,6 +25,7 @@ Public Class ViewAndTimerTests
                 Assert.Equal(New Size(330, 300), form.Size)
                 Assert.Equal("", form.Text)
                 Assert.Equal(FormBorderStyle.SizableToolWindow, form.FormBorderStyle)
+                Assert.True(form.AxVLCPlugin21.Right <= form.ClientSize.Width AndAlso form.AxVLCPlugin21.Bottom <= form.ClientSize.Height)
                 Raise(form.Transparentes_label1, "OnDoubleClick")
                 Assert.Equal(New Size(601, 487), form.Size)
                 Assert.StartsWith(" ATV Player Version", form.Text)
