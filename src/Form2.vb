@@ -95,13 +95,16 @@ Public Class Form2
 
     ''' <summary>
     ''' Each selector sets the others White before turning itself LimeGreen, so at most one file is
-    ''' written on Save.
+    ''' written on Save. The text box is emptied first, so where the file is missing it stays empty,
+    ''' and Save creates the file from what is typed there.
     ''' </summary>
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        On Error Resume Next
         Button4.BackColor = Color.White
         Button5.BackColor = Color.White
         Button6.BackColor = Color.White
         Button3.BackColor = Color.LimeGreen
+        TextBox1.Text = ""
         Dim SDat As StreamReader = New StreamReader(My.Computer.FileSystem.SpecialDirectories.MyDocuments + "\ATV-config\Config.ini")
         TextBox1.Text = SDat.ReadToEnd
 
@@ -109,10 +112,12 @@ Public Class Form2
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+        On Error Resume Next
         Button3.BackColor = Color.White
         Button5.BackColor = Color.White
         Button6.BackColor = Color.White
         Button4.BackColor = Color.LimeGreen
+        TextBox1.Text = ""
         Dim SDat As StreamReader = New StreamReader(My.Computer.FileSystem.SpecialDirectories.MyDocuments + "\ATV-config\HAMNET.ini")
         TextBox1.Text = SDat.ReadToEnd
 
@@ -120,6 +125,7 @@ Public Class Form2
     End Sub
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+        On Error Resume Next
         Button3.BackColor = Color.White
         Button4.BackColor = Color.White
         Button6.BackColor = Color.White
@@ -132,10 +138,12 @@ Public Class Form2
     End Sub
 
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
+        On Error Resume Next
         Button3.BackColor = Color.White
         Button4.BackColor = Color.White
         Button5.BackColor = Color.White
         Button6.BackColor = Color.LimeGreen
+        TextBox1.Text = ""
         Dim SDat As StreamReader = New StreamReader(My.Computer.FileSystem.SpecialDirectories.MyDocuments + "\ATV-config\SKYPE.ini")
         TextBox1.Text = SDat.ReadToEnd
 

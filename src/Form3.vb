@@ -52,21 +52,24 @@ Public Class Form3
         Button7.Visible = True
         TextBox1.Visible = True
         ' If the file cannot be opened, Reader stays Nothing and On Error Resume Next skips the
-        ' read and close, so TextBox1 keeps its old text and the Video options still open.
+        ' read and close; the editor then closes again, so no old text can be saved over the file,
+        ' and the Video options still open.
         Dim Reader As New StreamReader(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\ATV-config\USB_Config.ini")
         TextBox1.Text = Reader.ReadToEnd
         Reader.Close()
+        If Err.Number <> 0 Then Button7_Click_1(sender, e)
         StartForm.AxSkype1.Client.OpenOptionsDialog("Video")
     End Sub
 
     Private Sub Button6_Click_1(sender As Object, e As EventArgs) Handles Button6.Click
         On Error Resume Next
         Button_Start()
-        ' This overwrites the whole file with the text box contents; if it cannot be created, the
-        ' old list is still reloaded below.
+        ' This overwrites the whole file with the text box contents; if it cannot be created,
+        ' nothing below runs, so Save shows no success.
         Dim Writer As New StreamWriter(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\ATV-config\USB_Config.ini")
         Writer.Write(TextBox1.Text)
         Writer.Close()
+        If Err.Number <> 0 Then Exit Sub
         StartForm.USB_Bank()
         Button6.BackColor = Color.GreenYellow
         Button6.ForeColor = Color.Green

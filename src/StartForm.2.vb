@@ -87,7 +87,7 @@ Partial Public Class StartForm
                 MessageBox.Show("Unzulässige Bedienung. Beim Senden darf nicht die Bank umgeschaltet werden. Das Programm wird beendet!", "Wichtiger Hinweis!")
                 Stop_NSV()
                 If Mike_Mute = False Then
-                    Mike_Mute = False
+                    Mike_Mute = True
                     Mikro_Farbe()
                     ' WM_APPCOMMAND with 0x18 in the high word of lParam is the microphone-mute
                     ' command. It toggles the system state rather than setting it, so Mike_Mute
@@ -320,7 +320,7 @@ Partial Public Class StartForm
                 MessageBox.Show("Unzulässige Bedienung. Beim Senden darf nicht die Bank umgeschaltet werden. Das Programm wird beendet!", "Wichtiger Hinweis!")
                 Stop_NSV()
                 If Mike_Mute = False Then
-                    Mike_Mute = False
+                    Mike_Mute = True
                     Mikro_Farbe()
                     ' Same microphone toggle as in the HAM-2 branch above.
                     SendMessageW(Handle, WM_APPCOMMAND, Handle, CType(&H180000, IntPtr))

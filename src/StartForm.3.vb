@@ -192,12 +192,18 @@ Partial Public Class StartForm
                         AxVLCPlugin21.Width = 1360 : AxVLCPlugin21.Height = 790 : AxVLCPlugin21.Left = -700 : AxVLCPlugin21.Top = -390
                     Else : If Button4.BackColor = Color.LimeGreen And Microsoft.VisualBasic.Left(Button13.Text, 4) = "HAM-" Then
                             AxVLCPlugin21.Width = 1360 : AxVLCPlugin21.Height = 790 : AxVLCPlugin21.Left = -700 : AxVLCPlugin21.Top = -390
-                        Else : If Button2.BackColor = Color.LimeGreen And Microsoft.VisualBasic.Left(Button2.Text, 5) = "DB0TV" Then
+                        Else : If Button1.BackColor = Color.LimeGreen And Microsoft.VisualBasic.Left(Button1.Text, 5) = "DB0TV" Then
                                 AxVLCPlugin21.Width = 1360 : AxVLCPlugin21.Height = 790 : AxVLCPlugin21.Left = -700 : AxVLCPlugin21.Top = -390
-                            Else : If Button3.BackColor = Color.LimeGreen And Microsoft.VisualBasic.Left(Button3.Text, 5) = "DB0TV" Then
+                            Else : If Button2.BackColor = Color.LimeGreen And Microsoft.VisualBasic.Left(Button2.Text, 5) = "DB0TV" Then
                                     AxVLCPlugin21.Width = 1360 : AxVLCPlugin21.Height = 790 : AxVLCPlugin21.Left = -700 : AxVLCPlugin21.Top = -390
-                                Else
-                                    AxVLCPlugin21.Width = 1370 : AxVLCPlugin21.Height = 800 : AxVLCPlugin21.Left = -700 : AxVLCPlugin21.Top = -400
+                                Else : If Button3.BackColor = Color.LimeGreen And Microsoft.VisualBasic.Left(Button3.Text, 5) = "DB0TV" Then
+                                        AxVLCPlugin21.Width = 1360 : AxVLCPlugin21.Height = 790 : AxVLCPlugin21.Left = -700 : AxVLCPlugin21.Top = -390
+                                    Else : If Button4.BackColor = Color.LimeGreen And Microsoft.VisualBasic.Left(Button4.Text, 5) = "DB0TV" Then
+                                            AxVLCPlugin21.Width = 1360 : AxVLCPlugin21.Height = 790 : AxVLCPlugin21.Left = -700 : AxVLCPlugin21.Top = -390
+                                        Else
+                                            AxVLCPlugin21.Width = 1370 : AxVLCPlugin21.Height = 800 : AxVLCPlugin21.Left = -700 : AxVLCPlugin21.Top = -400
+                                        End If
+                                    End If
                                 End If
                             End If
                         End If
@@ -257,7 +263,7 @@ Partial Public Class StartForm
 #Region "SKYPE"
     Private Sub Button17_Click(sender As Object, e As EventArgs) Handles Button17.Click
         ' Any error in this handler is skipped and the next statement runs. If PlaceCall fails,
-        ' the button is still turned red and StartVideoSend is still set.
+        ' the handler runs again to end the call, so the button shows no call.
         On Error Resume Next
         ' Calls are only placed or ended when Skype is true and the bank button reads exactly
         ' "Bank 1".
@@ -279,6 +285,8 @@ Partial Public Class StartForm
             ' call.
             AxVLCPlugin21.audio.Volume = 0
             anruf = AxSkype1.PlaceCall(lines11(1))
+            If Err.Number <> 0 Then Button17_Click(sender, e) : Exit Sub
+            Button17.Tag = anruf
             ' The Skype client window is minimized, and TopMost keeps this form in front during
             ' the call.
             AxSkype1.Client.Minimize()
@@ -295,8 +303,8 @@ Partial Public Class StartForm
             AxVLCPlugin21.audio.Volume = ProgressValue
             TrackBar1.Visible = False
             Me.TopMost = False
-            ' Ends the call held in anruf, which is the latest call placed from any button.
-            anruf.Finish()
+            ' Ends the call placed from this button, kept in its Tag.
+            Button17.Tag.Finish()
         End If
     End Sub
     Private Sub Button18_Click_1(sender As Object, e As EventArgs) Handles Button18.Click
@@ -313,6 +321,8 @@ Partial Public Class StartForm
             Label13.Text = "OnTop EIN "
             AxVLCPlugin21.audio.Volume = 0
             anruf = AxSkype1.PlaceCall(lines11(4))
+            If Err.Number <> 0 Then Button18_Click_1(sender, e) : Exit Sub
+            Button18.Tag = anruf
             AxSkype1.Client.Minimize()
             Button18.BackColor = Color.Red
             StartVideoSend = True
@@ -325,7 +335,7 @@ Partial Public Class StartForm
             AxVLCPlugin21.audio.Volume = ProgressValue
             TrackBar1.Visible = False
             Me.TopMost = False
-            anruf.Finish()
+            Button18.Tag.Finish()
         End If
     End Sub
     Private Sub Button39_Click_1(sender As Object, e As EventArgs) Handles Button39.Click
@@ -347,6 +357,8 @@ Partial Public Class StartForm
             Me.TopMost = True
             Label13.Text = "OnTop EIN "
             anruf = AxSkype1.PlaceCall(lines11(7))
+            If Err.Number <> 0 Then Button39_Click_1(sender, e) : Exit Sub
+            Button39.Tag = anruf
             AxSkype1.Client.Minimize()
             Button39.BackColor = Color.Red
             StartVideoSend = True
@@ -359,7 +371,7 @@ Partial Public Class StartForm
             AxVLCPlugin21.audio.Volume = ProgressValue
             TrackBar1.Visible = False
             Me.TopMost = False
-            anruf.Finish()
+            Button39.Tag.Finish()
         End If
     End Sub
     Private Sub Button40_Click_1(sender As Object, e As EventArgs) Handles Button40.Click
@@ -378,6 +390,8 @@ Partial Public Class StartForm
             AxVLCPlugin21.audio.Volume = 0
             ' Calls lines11(10). Like Button18, there is no key check against ButtonRam.
             anruf = AxSkype1.PlaceCall(lines11(10))
+            If Err.Number <> 0 Then Button40_Click_1(sender, e) : Exit Sub
+            Button40.Tag = anruf
             AxSkype1.Client.Minimize()
             Button40.BackColor = Color.Red
             StartVideoSend = True
@@ -390,7 +404,7 @@ Partial Public Class StartForm
             AxVLCPlugin21.audio.Volume = ProgressValue
             TrackBar1.Visible = False
             Me.TopMost = False
-            anruf.Finish()
+            Button40.Tag.Finish()
         End If
     End Sub
 #End Region

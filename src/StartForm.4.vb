@@ -245,15 +245,15 @@ Partial Public Class StartForm
     Private Sub Label9_Click(sender As System.Object, e As System.EventArgs) Handles Label9.Click
         On Error Resume Next
         GroupBox1.Visible = False
-        ' The history folder and the /thumbs switch are passed as one argument string to the
-        ' viewer in ATV-config.
-        Process.Start(pfad & "\ATV-config\i_view32.exe", pfad & "\ATV-config\Historie1 /thumbs")
+        ' The history folder, quoted as its path may hold spaces, and the /thumbs switch are passed
+        ' as one argument string to the viewer in ATV-config.
+        Process.Start(pfad & "\ATV-config\i_view32.exe", Chr(34) & pfad & "\ATV-config\Historie1" & Chr(34) & " /thumbs")
     End Sub
 
     Private Sub Label10_Click(sender As System.Object, e As System.EventArgs) Handles Label10.Click
         On Error Resume Next
         GroupBox1.Visible = False
-        Process.Start(pfad & "\ATV-config\i_view32.exe", pfad & "\ATV-config\Historie2 /thumbs")
+        Process.Start(pfad & "\ATV-config\i_view32.exe", Chr(34) & pfad & "\ATV-config\Historie2" & Chr(34) & " /thumbs")
     End Sub
 
     Private Sub Label5_Click(sender As System.Object, e As System.EventArgs) Handles Label5.Click
@@ -264,11 +264,11 @@ Partial Public Class StartForm
     End Sub
 
     Private Sub Button38_Click(sender As System.Object, e As System.EventArgs) Handles Button38.Click
-        Process.Start(pfad & "\ATV-config\i_view32.exe", pfad & "\ATV-config\Historie1 /thumbs")
+        Process.Start(pfad & "\ATV-config\i_view32.exe", Chr(34) & pfad & "\ATV-config\Historie1" & Chr(34) & " /thumbs")
     End Sub
 
     Private Sub Button37_Click(sender As System.Object, e As System.EventArgs) Handles Button37.Click
-        Process.Start(pfad & "\ATV-config\i_view32.exe", pfad & "\ATV-config\Historie2 /thumbs")
+        Process.Start(pfad & "\ATV-config\i_view32.exe", Chr(34) & pfad & "\ATV-config\Historie2" & Chr(34) & " /thumbs")
     End Sub
 
 

@@ -271,6 +271,7 @@ Partial Public Class StartForm
                 MessageBox.Show("Unzulässige Bedienung. Beim Senden darf nicht die Bank umgeschaltet werden. Das Programm wird beendet!", "Wichtiger Hinweis!")
                 Stop_NSV()
                 If Mike_Mute = False Then
+                    Mike_Mute = True
                     Mikro_Farbe()
                     ' WM_APPCOMMAND carries its command in the high word of lParam. The same
                     ' message is sent to mute and to unmute, so it acts as a toggle: it is sent
@@ -305,8 +306,8 @@ Partial Public Class StartForm
             Button21.Visible = False
             Button22.Visible = False
 
-            ' On leaving HAM-1, the marker is restored only if BankRam is 6.
-            If BankRam = 6 Then
+            ' On leaving HAM-1 for Bank 7, the marker is restored only if BankRam is 7.
+            If BankRam = 7 Then
 
                 If ChannelRam = 1 Then
                     Button1.Image = PictureBox3.Image
@@ -390,7 +391,7 @@ Partial Public Class StartForm
                 MessageBox.Show("Unzulässige Bedienung. Beim Senden darf nicht die Bank umgeschaltet werden. Das Programm wird beendet!", "Wichtiger Hinweis!")
                 Stop_NSV()
                 If Mike_Mute = False Then
-                    Mike_Mute = False
+                    Mike_Mute = True
                     Mikro_Farbe()
                     SendMessageW(Handle, WM_APPCOMMAND, Handle, CType(&H180000, IntPtr))
                 End If
@@ -510,6 +511,7 @@ Partial Public Class StartForm
         Dim delta As Integer
         Dim p As Integer
         delta = value - oldValue
+        oldValue = value
 
         ' On XP the slider cannot go below 4.
         If Version_XP = True Then
@@ -520,7 +522,8 @@ Partial Public Class StartForm
         End If
         ' Each trackbar step sends five volume-key presses: 174 turns the volume down, 175 turns
         ' it up. Example: moving from 10 to 13 gives delta 3, so 15 volume-up presses. oldValue
-        ' starts at 0, so the first scroll counts from 0.
+        ' starts at 0, so the first scroll counts from 0. It is set before the presses, so a scroll
+        ' that arrives during them counts only its own steps.
         For p = 1 To Math.Abs(delta) * 5
             If delta < 0 Then
                 keybd_event(174, 0, 0, 0)
@@ -530,7 +533,6 @@ Partial Public Class StartForm
                 Application.DoEvents()
             End If
         Next p
-        oldValue = value
 
     End Sub
 
@@ -539,11 +541,13 @@ Partial Public Class StartForm
         On Error Resume Next
         ' Raises SysVolume by 2 per tick until it passes 96. Starting from 0, that takes 49 ticks,
         ' ending at 98. TrackBar1.Maximum must be at least 100 for the final assignment. Any error
-        ' there is skipped by On Error Resume Next.
+        ' there is skipped by On Error Resume Next. oldValue follows, so the next scroll counts
+        ' from there.
         SysVolume = SysVolume + 2
         Lauter()
         If SysVolume > 96 Then
             TrackBar1.Value = 100
+            oldValue = TrackBar1.Value
             Timer4.Enabled = False
         Else
         End If
@@ -589,15 +593,18 @@ Partial Public Class StartForm
     Private Sub Timer7_Tick(sender As System.Object, e As System.EventArgs) Handles Timer7.Tick
 
         Dim State As Int32
+        Static Ctrl_Down As Boolean
 
         ' A nonzero result means the right Control key (163) is down or was pressed since the last
-        ' call. While sending, it works as a push-to-toggle for the microphone button.
+        ' call. While sending, each press works as a push-to-toggle for the microphone button; a
+        ' key held over several ticks toggles it once.
         State = GetAsyncKeyState(163)
-        If State <> 0 Then
+        If State <> 0 And Not Ctrl_Down Then
             If Button21.BackColor = Color.LimeGreen Then
                 Button23.PerformClick()
             End If
         End If
+        Ctrl_Down = State <> 0
 
         ' Offline in a HAM bank, only the button that moves to the other HAM bank is enabled.
         ' Button20 goes from HAM-2 to HAM-1, and from HAM-1 it would leave for Bank 7, so it is
@@ -657,11 +664,14 @@ Partial Public Class StartForm
 
 
     Private Sub Button23_Paint(sender As System.Object, e As System.Windows.Forms.PaintEventArgs) Handles Button23.Paint
+        ' The region is set on the first paint only, as setting it paints the button again.
+        If Button23.Region IsNot Nothing Then Exit Sub
         Dim myButton As New Drawing2D.GraphicsPath
         ' The button is clipped to a 20-pixel circle at offset (10, 10), so it must be at least 30
         ' by 30 pixels to show the whole circle. Clicks outside the circle do not reach it.
         myButton.AddEllipse(New Rectangle(10, 10, 20, 20))
         Button23.Region = New Region(myButton)
+        myButton.Dispose()
     End Sub
     ''' <summary>
     ''' Ignored until NSV has been started (Button21 no longer Yellow).

@@ -2,12 +2,14 @@ Public Class transparentes_label
     Inherits Control ' Erbt von control
     Protected Overrides Sub OnTextChanged(ByVal e As System.EventArgs)
         MyBase.OnTextChanged(e)
-        ' Repaint so the new text replaces the old drawing.
+        ' Repaint the parent under the label too, so its background covers the old text.
+        Me.Parent?.Invalidate(Me.Bounds, True)
         Me.Invalidate()
     End Sub
     Protected Overrides Sub OnPaint(ByVal e As System.Windows.Forms.PaintEventArgs)
-        Dim brush As Brush = New SolidBrush(Me.ForeColor)
-        e.Graphics.DrawString(Me.Text, Me.Font, brush, New PointF(-1, 0))
+        Using brush As Brush = New SolidBrush(Me.ForeColor)
+            e.Graphics.DrawString(Me.Text, Me.Font, brush, New PointF(-1, 0))
+        End Using
     End Sub
     Protected Overrides Sub OnPaintBackground(ByVal pevent As System.Windows.Forms.PaintEventArgs)
         ' nichts tun  = Hintergrund nicht malen

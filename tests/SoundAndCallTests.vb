@@ -81,6 +81,10 @@ Public Class SoundAndCallTests
                 Tick(form.Timer4)
                 Assert.Equal(100, form.TrackBar1.Value)
                 Assert.False(form.Timer4.Enabled)
+                Assert.Equal({"user32 keybd_event 174 down"}, User32Lines(Sub()
+                                                                          form.TrackBar1.Value = 99
+                                                                          Raise(form.TrackBar1, "OnScroll")
+                                                                      End Sub).Distinct)
             End Sub)
     End Sub
 End Class

@@ -4,6 +4,10 @@ Public Class ViewAndTimerTests
         Run(Sub(form)
                 Raise(form.Transparentes_label1, "OnDoubleClick")
                 Assert.False(form.Fullsreen)
+                Dim repainted As Rectangle
+                AddHandler form.Transparentes_label1.Parent.Invalidated, Sub(s, args) repainted = args.InvalidRect
+                form.Transparentes_label1.Text = "ATV"
+                Assert.Equal(form.Transparentes_label1.Bounds, repainted)
                 Click(form.Button1)
                 Raise(form.Transparentes_label1, "OnDoubleClick")
                 Assert.True(form.Fullsreen)
