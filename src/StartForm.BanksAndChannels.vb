@@ -473,27 +473,23 @@ Partial Public Class StartForm
         ' "dw" holds from MouseDown until MouseUp sets "up", so the button's held state can be
         ' read at any time.
         Button15_Mouse = "up"
-        Exit Sub
     End Sub
 
-    Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.MouseDown
+    Private Sub Button15_MouseDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.MouseDown
         Button15_Mouse = "dw"
-        Exit Sub
     End Sub
     Private Sub Button16_MouseUp(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button16.MouseUp
         Button16_Mouse = "up"
-        Exit Sub
     End Sub
-    Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.MouseDown
+    Private Sub Button16_MouseDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.MouseDown
         Button16_Mouse = "dw"
-        Exit Sub
     End Sub
 
     '----------------------------------------------------------------------------------------------------------------------Allgemeines
 
     '----------------------------------------------------------------------------------------------------------------Reingezoomt bei Doppelklick
 
-    Private Sub Transparentes_label1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Transparentes_label1.DoubleClick
+    Private Sub Transparentes_label1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Transparentes_label1.DoubleClick
         FullScreen()
 
     End Sub

@@ -561,17 +561,6 @@ Partial Public Class StartForm
     End Sub
 
 
-    Private Sub Button15_MouseUp(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles Button15.MouseUp
-    End Sub
-
-    Private Sub Button15_Click(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles Button15.MouseDown
-    End Sub
-    Private Sub Button16_MouseUp(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles Button16.MouseUp
-    End Sub
-    Private Sub Button16_Click(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles Button16.MouseDown
-    End Sub
-
-
     ''' <summary>
     ''' Yellow means the encoder is stopped, and a click starts it. Any other colour stops it.
     ''' </summary>
