@@ -574,12 +574,12 @@ Partial Public Class StartForm
     End Sub
 
     Private Sub Timer6_Tick(sender As System.Object, e As System.EventArgs) Handles Timer6.Tick
-        ' One-shot: with Spit_Count 3 or 4 it clicks the matching split button. Any other value
+        ' One-shot: with Split_Count 3 or 4 it clicks the matching split button. Any other value
         ' only shows the player.
-        If Spit_Count = 3 Then
+        If Split_Count = 3 Then
             Button27.PerformClick()
         End If
-        If Spit_Count = 4 Then
+        If Split_Count = 4 Then
             Button28.PerformClick()
         End If
         AxVLCPlugin21.Visible = True

@@ -32,7 +32,7 @@ Partial Public Class StartForm
     Dim Button15_Mouse As String
     Dim Button16_Mouse As String
     Dim Mike_Mute As Boolean
-    Dim Ok_Dalay As Integer
+    Dim Ok_Delay As Integer
 
     Friend WithEvents Transparentes_label1 As ATV_Player3.transparentes_label
     Friend WithEvents Label12 As System.Windows.Forms.Label
@@ -522,8 +522,8 @@ Partial Public Class StartForm
         End If
 
         ' Countdown that decreases by one per tick and stops at 0.
-        Ok_Dalay = Ok_Dalay - 1
-        If Ok_Dalay < 0 Then Ok_Dalay = 0
+        Ok_Delay = Ok_Delay - 1
+        If Ok_Delay < 0 Then Ok_Delay = 0
         ' Mid counts from 1, so with a time format like "14:05:39" position 8 is the units digit
         ' of the seconds, and this block runs on every tick that falls in a second ending in 9. A
         ' culture whose long time format drops the leading zero or adds a 12-hour suffix shifts

@@ -13,7 +13,7 @@ Partial Public Class StartForm
     Dim Ram_Left As Integer
     Dim RamMin_width As Integer
     Dim RamMin_Height As Integer
-    Dim RamMim_Top As Integer
+    Dim RamMin_Top As Integer
     Dim RamMin_Left As Integer
     Dim NewRam_Min As Boolean
     Public Fullsreen As Boolean
@@ -167,7 +167,7 @@ Partial Public Class StartForm
                             Me.MaximumSize = New System.Drawing.Point(469, 386)
                             Me.Width = RamMin_width
                             Me.Height = RamMin_Height
-                            Me.Top = RamMim_Top
+                            Me.Top = RamMin_Top
                             Me.Left = RamMin_Left
                             NewRam_Min = False
 

@@ -21,7 +21,7 @@ Partial Public Class StartForm
     ''' Set to 3 by Button27 and 4 by Button28 just before Timer6 is enabled, so it records which
     ''' quarter button was pressed.
     ''' </summary>
-    Dim Spit_Count As Integer
+    Dim Split_Count As Integer
     Dim VideoSend As Integer
 
 #Region "VLC Normal Large"
@@ -121,9 +121,9 @@ Partial Public Class StartForm
     End Sub
     Private Sub Button27_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button27.Click
         ' Unlike Button25 and Button26, this button does not re-click itself after a reset. The
-        ' player is hidden, the view is restored and Timer6 is enabled, with Spit_Count recording
+        ' player is hidden, the view is restored and Timer6 is enabled, with Split_Count recording
         ' this button.
-        Spit_Count = 3
+        Split_Count = 3
         If Button25.BackColor = Color.Lime Or Button26.BackColor = Color.Lime Or Button27.BackColor = Color.Lime Or Button28.BackColor = Color.Lime Then
             AxVLCPlugin21.Visible = False
             Button29.PerformClick()
@@ -173,7 +173,7 @@ Partial Public Class StartForm
     End Sub
     Private Sub Button28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button28.Click
         ' Same deferred handling as Button27, with 4 recorded for this button.
-        Spit_Count = 4
+        Split_Count = 4
         If Button25.BackColor = Color.Lime Or Button26.BackColor = Color.Lime Or Button27.BackColor = Color.Lime Or Button28.BackColor = Color.Lime Then
             AxVLCPlugin21.Visible = False
 
