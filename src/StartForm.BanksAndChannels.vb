@@ -549,23 +549,18 @@ Partial Public Class StartForm
             wait = False
             Disconnect = 0
         End If
-        Dim imagedata As Image
         ' Characters 7 and 8 are the seconds in the same format, so relay pictures and picture
         ' checks refresh only during second 31 of each minute, on every tick that lands within it.
         If Mid(TimeOfDay, 7, 2) = "31" Then
             If EVLEREL Then
                 If Button13.Text = "Bank 2" Then
-                    imagedata = DB0QF("http://relay-pictures.example/db0qf/archiv/currentpic_1.jpg")
-                    PictureBox5.Image = imagedata
-                    imagedata = DB0QF("http://relay-pictures.example/db0qf/image1")
-                    PictureBox6.Image = imagedata
+                    PictureBox5.Image = DB0QF("http://relay-pictures.example/db0qf/archiv/currentpic_1.jpg")
+                    PictureBox6.Image = DB0QF("http://relay-pictures.example/db0qf/image1")
                     ' The second pair of pictures belongs to the DB0QF channel and loads only
                     ' while that channel is selected.
                     If ButtonRam = "DB0QF" Then
-                        imagedata = DB0QF("http://relay-pictures.example/db0qf/archiv/currentpic_2.jpg")
-                        PictureBox7.Image = imagedata
-                        imagedata = DB0QF("http://relay-pictures.example/db0qf/archiv/bake.jpg")
-                        PictureBox8.Image = imagedata
+                        PictureBox7.Image = DB0QF("http://relay-pictures.example/db0qf/archiv/currentpic_2.jpg")
+                        PictureBox8.Image = DB0QF("http://relay-pictures.example/db0qf/archiv/bake.jpg")
                     End If
                 End If
             End If
