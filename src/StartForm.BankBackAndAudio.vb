@@ -520,16 +520,16 @@ Partial Public Class StartForm
             TrackBar1.Minimum = 0
 
         End If
-        ' Each trackbar step sends five volume-key presses: 174 turns the volume down, 175 turns
-        ' it up. Example: moving from 10 to 13 gives delta 3, so 15 volume-up presses. oldValue
-        ' starts at 0, so the first scroll counts from 0. It is set before the presses, so a scroll
-        ' that arrives during them counts only its own steps.
+        ' Each trackbar step sends five presses of VolumeDown or VolumeUp. Example: moving from 10 to
+        ' 13 gives delta 3, so 15 volume-up presses. oldValue starts at 0, so the first scroll counts
+        ' from 0. It is set before the presses, so a scroll that arrives during them counts only its
+        ' own steps.
         For p = 1 To Math.Abs(delta) * 5
             If delta < 0 Then
-                keybd_event(174, 0, 0, 0)
+                keybd_event(Keys.VolumeDown, 0, 0, 0)
                 Application.DoEvents()
             Else
-                keybd_event(175, 0, 0, 0)
+                keybd_event(Keys.VolumeUp, 0, 0, 0)
                 Application.DoEvents()
             End If
         Next p
@@ -595,10 +595,10 @@ Partial Public Class StartForm
         Dim State As Int32
         Static Ctrl_Down As Boolean
 
-        ' A nonzero result means the right Control key (163) is down or was pressed since the last
+        ' A nonzero result means the right Control key is down or was pressed since the last
         ' call. While sending, each press works as a push-to-toggle for the microphone button; a
         ' key held over several ticks toggles it once.
-        State = GetAsyncKeyState(163)
+        State = GetAsyncKeyState(Keys.RControlKey)
         If State <> 0 And Not Ctrl_Down Then
             If Button21.BackColor = Color.LimeGreen Then
                 Button23.PerformClick()
@@ -655,7 +655,7 @@ Partial Public Class StartForm
     ''' One press of the volume-up key.
     ''' </summary>
     Private Sub Lauter()
-        keybd_event(175, 0, 0, 0)
+        keybd_event(Keys.VolumeUp, 0, 0, 0)
     End Sub
 
     Private Declare Function SendMessageW Lib "user32" (ByVal hWnd As IntPtr, ByVal Msg As Integer, ByVal wParam As IntPtr, ByVal lParam As IntPtr) As IntPtr
